@@ -1,0 +1,85 @@
+Imports System.IO
+Imports System.Text
+Public Class configuration
+    'コンフィグファイル名
+    Dim FileName As String = "fukiya.cfg"
+    'コンフィグ書き込み用
+    Dim TextWrite As StreamWriter
+    'コンフィグ読み取り用
+    Dim TextRead As StreamReader
+    Dim Config_All As String                        'コンフィグファイルの内容
+    Dim Config_Array() As String                    'コンフィグ分割用
+    Dim Config_To As String                         '通知先のメールアドレス
+    Dim Config_From As String                       '通知元のメールアドレス
+    Dim Config_SMTP As String                       'メール送信に使うSMTPサーバ
+    Dim Config_SMTP_Port As Integer                 'SMTPで使用するポート番号
+    Dim Config_SMTP_Timeout As Integer              'SMTPでのタイムアウト時間(ms)
+    Dim Config_SMTP_SSL As Boolean                  'SMTPでSSLを使用するかどうか
+    Dim Config_SMTP_Auth As Boolean                 'SMTPで認証を行うかどうか
+    Dim Config_SMTP_ID As String                    'SMTP認証のID
+    Dim Config_SMTP_Pass As String                  'SMTP認証のパスワード
+    Private Sub configuration_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+        'パスワード入力文字を*に変更
+        TextBox_Pass.PasswordChar = "*"c
+        If System.IO.File.Exists(FileName) Then
+            '存在する場合、読み取り
+            TextRead = New StreamReader(FileName, System.Text.Encoding.Default)
+            Config_All = TextRead.ReadToEnd()
+            TextRead.Close()
+
+            Config_Array = Config_All.Split(Chr(44))                                'splitで文字列を分割し、配列に格納する
+            If Config_Array.Length >= 9 Then
+                Config_To = Config_Array(0)
+                Config_From = Config_Array(1)
+                Config_SMTP = Config_Array(2)
+                Config_SMTP_Port = CInt(Config_Array(3))
+                Config_SMTP_Timeout = CInt(Config_Array(4))
+                Config_SMTP_SSL = CBool(Config_Array(5))
+                Config_SMTP_Auth = CBool(Config_Array(6))
+                Config_SMTP_ID = Config_Array(7)
+                Config_SMTP_Pass = Config_Array(8)
+
+                TextBox_To.Text = Config_To                                             'Textから取り出したアドレス等を各エリア内に表示する
+                TextBox_From.Text = Config_From
+                TextBox_SMTP.Text = Config_SMTP
+                TextBox_Port.Text = Config_Array(3)
+                TextBox_Timeout.Text = Config_Array(4)
+                CheckBox_SSL.Checked = Config_SMTP_SSL
+                CheckBox_Auth.Checked = Config_SMTP_Auth
+                TextBox_ID.Text = Config_SMTP_ID
+                TextBox_Pass.Text = Config_SMTP_Pass
+            End If
+        Else
+            '存在しない場合、作成する
+            TextWrite = File.CreateText(FileName)
+            TextWrite.Close()
+        End If
+
+    End Sub
+    Private Sub Button_cancel_config_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button_cancel_config.Click
+        'Exit
+        Close()
+
+    End Sub
+
+    Private Sub Button_save_config_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button_save_config.Click
+        '各設定値の代入
+        Config_To = TextBox_To.Text
+        Config_From = TextBox_From.Text
+        Config_SMTP = TextBox_SMTP.Text
+        Config_SMTP_Port = CInt(TextBox_Port.Text)
+        Config_SMTP_Timeout = CInt(TextBox_Timeout.Text)
+        Config_SMTP_SSL = CheckBox_SSL.Checked
+        Config_SMTP_Auth = CheckBox_Auth.Checked
+        Config_SMTP_ID = TextBox_ID.Text
+        Config_SMTP_Pass = TextBox_Pass.Text
+        Config_All = TextBox_To.Text & "," & TextBox_From.Text & "," & TextBox_SMTP.Text & "," & TextBox_Port.Text & "," & TextBox_Timeout.Text _
+                     & "," & CStr(CheckBox_SSL.Checked) & "," & CStr(CheckBox_Auth.Checked) & "," & TextBox_ID.Text & "," & TextBox_Pass.Text
+        '各設定値の書き込み
+        TextWrite = New StreamWriter(New FileStream(FileName, FileMode.Create))                   '上書きモード、ファイルなかったら作成
+        TextWrite.Write(Config_All)
+        TextWrite.Close()
+        'Exit
+        Close()
+    End Sub
+End Class
