@@ -23,11 +23,20 @@ Public Class configuration
         TextBox_Pass.PasswordChar = "*"c
         If System.IO.File.Exists(FileName) Then
             '存在する場合、読み取り
-            TextRead = New StreamReader(FileName, System.Text.Encoding.Default)
+            TextRead = New StreamReader(FileName, System.Text.Encoding.UTF8)
             Config_All = TextRead.ReadToEnd()
             TextRead.Close()
 
             Config_Array = Config_All.Split(Chr(44))                                'splitで文字列を分割し、配列に格納する
+            Try
+                '""で囲まれた値は、カンマを含んでいても1つの値として読む
+                Dim Parser As New FileIO.TextFieldParser(New StringReader(Config_All))
+                Parser.SetDelimiters(",")
+                Parser.TrimWhiteSpace = False
+                Config_Array = If(Parser.ReadFields(), Config_Array)
+            Catch ex As FileIO.MalformedLineException
+                '閉じていない"で始まる値があれば、splitの結果のまま読む
+            End Try
             If Config_Array.Length >= 9 Then
                 Config_To = Config_Array(0)
                 Config_From = Config_Array(1)
@@ -67,14 +76,19 @@ Public Class configuration
         Config_To = TextBox_To.Text
         Config_From = TextBox_From.Text
         Config_SMTP = TextBox_SMTP.Text
+        'ポート番号とタイムアウトが数値でなければ、保存せずに知らせる
+        If Not Integer.TryParse(TextBox_Port.Text, Config_SMTP_Port) OrElse Not Integer.TryParse(TextBox_Timeout.Text, Config_SMTP_Timeout) Then
+            MessageBox.Show("SMTP PortとSMTP Timeoutには数値を入力してください。")
+            Exit Sub
+        End If
         Config_SMTP_Port = CInt(TextBox_Port.Text)
         Config_SMTP_Timeout = CInt(TextBox_Timeout.Text)
         Config_SMTP_SSL = CheckBox_SSL.Checked
         Config_SMTP_Auth = CheckBox_Auth.Checked
         Config_SMTP_ID = TextBox_ID.Text
         Config_SMTP_Pass = TextBox_Pass.Text
-        Config_All = TextBox_To.Text & "," & TextBox_From.Text & "," & TextBox_SMTP.Text & "," & TextBox_Port.Text & "," & TextBox_Timeout.Text _
-                     & "," & CStr(CheckBox_SSL.Checked) & "," & CStr(CheckBox_Auth.Checked) & "," & TextBox_ID.Text & "," & TextBox_Pass.Text
+        Config_All = Quote(TextBox_To.Text) & "," & Quote(TextBox_From.Text) & "," & Quote(TextBox_SMTP.Text) & "," & TextBox_Port.Text & "," & TextBox_Timeout.Text _
+                     & "," & CStr(CheckBox_SSL.Checked) & "," & CStr(CheckBox_Auth.Checked) & "," & Quote(TextBox_ID.Text) & "," & Quote(TextBox_Pass.Text)
         '各設定値の書き込み
         TextWrite = New StreamWriter(New FileStream(FileName, FileMode.Create))                   '上書きモード、ファイルなかったら作成
         TextWrite.Write(Config_All)
@@ -82,4 +96,12 @@ Public Class configuration
         'Exit
         Close()
     End Sub
+
+    'カンマや"を含む値は""で囲み、中の"は""にする
+    Private Function Quote(ByVal Value As String) As String
+        If Value.Contains(",") OrElse Value.Contains("""") Then
+            Return """" & Value.Replace("""", """""") & """"
+        End If
+        Return Value
+    End Function
 End Class

@@ -82,6 +82,41 @@ Public Class ConfigurationTests
     End Sub
 
     <Fact>
+    Public Sub Save_WithAPortThatIsNoNumberShowsAMessageAndKeepsTheFileAndTheWindow()
+        File.WriteAllText("fukiya.cfg", "to,from,smtp,587,3000,True,False,id,pw")
+        Dim MessageShown As Boolean = False
+        Using form = Open(), MessageCloser As New Timer With {.Interval = 100}
+            AddHandler MessageCloser.Tick, Sub()
+                                               MessageCloser.Stop()
+                                               Dim Message = Application.OpenForms.Cast(Of Form)().First(Function(f) f IsNot form)
+                                               MessageShown = True
+                                               Message.Close()
+                                           End Sub
+            MessageCloser.Start()
+            form.Controls("TextBox_Port").Text = ""
+            CType(form.Controls("Button_save_config"), Button).PerformClick()
+            Assert.True(MessageShown)
+            Assert.False(form.IsDisposed)
+            Assert.Equal("to,from,smtp,587,3000,True,False,id,pw", File.ReadAllText("fukiya.cfg"))
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub Save_KeepsCommasAndQuotesInTheValuesForTheNextOpen()
+        Dim form = Open()
+        form.Controls("TextBox_To").Text = "a@x,b@y"
+        form.Controls("TextBox_ID").Text = "i,d"
+        form.Controls("TextBox_Pass").Text = "p,""w"
+        CType(form.Controls("Button_save_config"), Button).PerformClick()
+        Using again = Open()
+            Assert.Equal("a@x,b@y", again.Controls("TextBox_To").Text)
+            Assert.Equal("25", again.Controls("TextBox_Port").Text)
+            Assert.Equal("i,d", again.Controls("TextBox_ID").Text)
+            Assert.Equal("p,""w", again.Controls("TextBox_Pass").Text)
+        End Using
+    End Sub
+
+    <Fact>
     Public Sub Cancel_ClosesAndLeavesTheFileAsItWas()
         File.WriteAllText("fukiya.cfg", "to,from,smtp,587,3000,True,False,id,pw")
         Dim form = Open()
