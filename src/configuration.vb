@@ -27,7 +27,7 @@ Public Class configuration
             Config_All = TextRead.ReadToEnd()
             TextRead.Close()
 
-            Config_Array = Config_All.Split(Chr(44))                                'splitで文字列を分割し、配列に格納する
+            Config_Array = Config_All.Split(","c)                                'splitで文字列を分割し、配列に格納する
             Try
                 '""で囲まれた値は、カンマを含んでいても1つの値として読む
                 Dim Parser As New FileIO.TextFieldParser(New StringReader(Config_All))
