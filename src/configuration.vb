@@ -88,7 +88,7 @@ Public Class configuration
         Config_SMTP_ID = TextBox_ID.Text
         Config_SMTP_Pass = TextBox_Pass.Text
         Config_All = Quote(TextBox_To.Text) & "," & Quote(TextBox_From.Text) & "," & Quote(TextBox_SMTP.Text) & "," & TextBox_Port.Text & "," & TextBox_Timeout.Text _
-                     & "," & CStr(CheckBox_SSL.Checked) & "," & CStr(CheckBox_Auth.Checked) & "," & Quote(TextBox_ID.Text) & "," & Quote(TextBox_Pass.Text)
+                     & "," & CheckBox_SSL.Checked & "," & CheckBox_Auth.Checked & "," & Quote(TextBox_ID.Text) & "," & Quote(TextBox_Pass.Text)
         '各設定値の書き込み
         TextWrite = New StreamWriter(New FileStream(FileName, FileMode.Create))                   '上書きモード、ファイルなかったら作成
         TextWrite.Write(Config_All)
