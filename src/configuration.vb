@@ -81,8 +81,6 @@ Public Class configuration
             MessageBox.Show("SMTP PortとSMTP Timeoutには数値を入力してください。")
             Exit Sub
         End If
-        Config_SMTP_Port = CInt(TextBox_Port.Text)
-        Config_SMTP_Timeout = CInt(TextBox_Timeout.Text)
         Config_SMTP_SSL = CheckBox_SSL.Checked
         Config_SMTP_Auth = CheckBox_Auth.Checked
         Config_SMTP_ID = TextBox_ID.Text
