@@ -21,9 +21,9 @@ Public Class configuration
     Private Sub configuration_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         'パスワード入力文字を*に変更
         TextBox_Pass.PasswordChar = "*"c
-        If System.IO.File.Exists(FileName) Then
+        If File.Exists(FileName) Then
             '存在する場合、読み取り
-            TextRead = New StreamReader(FileName, System.Text.Encoding.UTF8)
+            TextRead = New StreamReader(FileName, Encoding.UTF8)
             Config_All = TextRead.ReadToEnd()
             TextRead.Close()
 
